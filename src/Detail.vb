@@ -408,10 +408,9 @@ Public Class Detail
                 hostname_mul = Mid(hostname_mul, hostname_mul.Length - 4 + 1, 4)
             End If
 
-            ' Only firmware strictly between "A5" and "A6" (for example "A5.1") takes this branch;
-            ' "A5" itself and A6 or later use the one below. Version is compared as a string, not
-            ' a number.
-            If Version > "A5" And Version < "A6" Then
+            ' Firmware from "A5" up to "A6" (for example "A5" or "A5.1") takes this branch, as on
+            ' load; A6 or later uses the one below. Version is compared as a string, not a number.
+            If Version >= "A5" And Version < "A6" Then
                 Select Case cmbConnMethod.SelectedIndex
                     Case 0
                         If cmbCastingMode.SelectedIndex = 0 Then
@@ -443,18 +442,18 @@ Public Class Detail
                         End If
                 End Select
             Else
-                ' Under multicast casting, only OSD (index 2) and Direct (4) store a code other
-                ' than "0". The "M" and "2" codes, and their hostname_mul and conn_txip values,
-                ' are written only under unicast.
+                ' As in cmbConnMethod_SelectedIndexChanged, the "M" code and its hostname_mul are
+                ' written only under multicast, and the "2" code and its conn_txip only under
+                ' unicast.
                 Select Case cmbConnMethod.SelectedIndex
                     Case 0
                         detail_list("conn_method") = "0"
                     Case 1
                         If cmbCastingMode.SelectedIndex = 0 Then
-                            detail_list("conn_method") = "0"
-                        Else
                             detail_list("conn_method") = "M"
                             detail_list("hostname_mul") = hostname_mul
+                        Else
+                            detail_list("conn_method") = "0"
                         End If
                     Case 2
                         detail_list("conn_method") = "1"
