@@ -497,8 +497,9 @@ Public Class Detail
             detail_list("soip_type2") = "y"
         End If
 
-        ' Restores the "-8n1" suffix that was stripped on load.
-        detail_list("s0_baudrate") = cmbBaudrate.Text & "-8n1"
+        ' Restores the "-8n1" suffix that was stripped on load. A stored rate not in the list
+        ' leaves no selection and is kept as it was.
+        If cmbBaudrate.SelectedIndex >= 0 Then detail_list("s0_baudrate") = cmbBaudrate.Text & "-8n1"
 
         Me.DialogResult = Windows.Forms.DialogResult.OK
         Me.Close()
