@@ -28,8 +28,8 @@ Public Module Program
     Public Function ReadDevice(ByVal path As String) As device
         Dim dev As New device
         For Each line As String In IO.File.ReadAllLines(path)
-            If line.StartsWith("#") OrElse Not line.Contains("=") Then Continue For
             Dim pos As Integer = line.IndexOf("=")
+            If line.StartsWith("#") OrElse pos < 0 Then Continue For
             dev.detail_list(line.Substring(0, pos)) = line.Substring(pos + 1)
         Next
         dev.Mode = CInt(dev.detail_list("Mode"))
