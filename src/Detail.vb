@@ -342,10 +342,7 @@ Public Class Detail
     ''' detail_list as it was loaded.
     ''' </summary>
     Private Sub btnFactory_Click(sender As System.Object, e As System.EventArgs) Handles btnFactory.Click
-        Dim res As DialogResult = MessageBox.Show("Do you want to factory default this device?", "Factory Default", MessageBoxButtons.YesNo)
-        ' DialogResult is compared with MsgBoxResult.Yes; this works because both enums give Yes
-        ' the value 6.
-        If res = MsgBoxResult.Yes Then
+        If MessageBox.Show("Do you want to factory default this device?", "Factory Default", MessageBoxButtons.YesNo) = Windows.Forms.DialogResult.Yes Then
             bFactory = True
             Me.DialogResult = Windows.Forms.DialogResult.OK
             Me.Close()
