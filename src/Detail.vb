@@ -74,11 +74,11 @@ Public Class Detail
         ' An unrecognised ip_mode leaves no selection and the address boxes disabled. Save then
         ' leaves ip_mode as it was.
         Select Case detail_list("ip_mode")
-            Case Is = "autoip"
+            Case "autoip"
                 cmbIPMode.SelectedIndex = 0
-            Case Is = "dhcp"
+            Case "dhcp"
                 cmbIPMode.SelectedIndex = 1
-            Case Is = "static"
+            Case "static"
                 cmbIPMode.SelectedIndex = 2
                 txtIPAddress.Enabled = True
                 txtSubnet.Enabled = True
@@ -172,13 +172,13 @@ Public Class Detail
                     If hostname_user.Length <> 6 Then hostname_user = "0,0000"
 
                     Select Case detail_list("conn_method")
-                        Case Is = "1"
+                        Case "1"
                             ' Each assignment runs cmbConnMethod_SelectedIndexChanged at once, and
                             ' that handler can reset the index to 0. The Enabled lines that follow
                             ' then override what the handler set. cmbCastingMode is already
                             ' selected above, so the handler sees the right casting mode.
                             cmbConnMethod.SelectedIndex = 2
-                        Case Is = "2"
+                        Case "2"
                             cmbConnMethod.SelectedIndex = 3
                             txtTXIP.Enabled = True
                         Case Else
@@ -197,16 +197,16 @@ Public Class Detail
                     cmbConnMethod.Items.Add("TX IP")
                     cmbConnMethod.Items.Add("Direct Connection")
                     Select Case detail_list("conn_method")
-                        Case Is = "1"
+                        Case "1"
                             cmbConnMethod.SelectedIndex = 2
-                        Case Is = "2"
+                        Case "2"
                             cmbConnMethod.SelectedIndex = 3
                             txtTXIP.Enabled = True
-                        Case Is = "M"
+                        Case "M"
                             cmbConnMethod.SelectedIndex = 1
                             cmbMulticastIP2.Enabled = True
                             txtMulticastIP3.Enabled = True
-                        Case Is = "direct"
+                        Case "direct"
                             cmbConnMethod.SelectedIndex = 4
                         Case Else
                             cmbConnMethod.SelectedIndex = 0
