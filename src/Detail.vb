@@ -106,7 +106,7 @@ Public Class Detail
             ' the 0 to 9 combo and the other three go into the text box. For example, "1234" gives
             ' combo 1 and text "234".
             If hostname_id.Length <> 4 Then hostname_id = "0000"
-            If IsNumeric(hostname_id) = False Then hostname_id = "0000"
+            If Not IsNumeric(hostname_id) Then hostname_id = "0000"
             detail_list("hostname_id") = hostname_id
             txtMulticastIPPrefix.Text = detail_list("multicast_ip_prefix")
             lblMulticastIP1.Text = detail_list("multicast_ip_prefix")
