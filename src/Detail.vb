@@ -306,9 +306,7 @@ Public Class Detail
             cmbMulticastIP2.Enabled = False
             txtMulticastIP3.Enabled = False
 
-            If Mode = 1 Then
-
-            Else
+            If Mode <> 1 Then
                 If cmbConnMethod.SelectedIndex = 1 Then
                     cmbConnMethod.SelectedIndex = 0
                     txtTXIP.Enabled = False
